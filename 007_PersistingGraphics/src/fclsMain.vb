@@ -47,6 +47,7 @@ Public Class fclsMain
         ' Shrinking by one pixel keeps the ellipse's right and bottom edges inside the bitmap.
         r.Inflate ( -1 , -1 )
         g.DrawEllipse ( Pens.Orange , r )
+        g.Dispose ( )
 
     End Sub 'InitializeSurface
 
@@ -89,8 +90,9 @@ Public Class fclsMain
         ' The text goes into the bitmap and appears on screen only after Invalidate.
         g.DrawString ( txtInput.Text , objFont , Brushes.Red , intX , intY )
 
-        ' Dispose of the Graphics object since you no longer need it for this example.
+        ' Dispose of the Graphics object and the font since you no longer need them for this example.
         g.Dispose ( )
+        objFont.Dispose ( )
 
         ' Invalidate the screen to initiate a repaint and copy the Bitmap to the form.
         Invalidate ( )
