@@ -12,24 +12,24 @@ namespace Lists
 		private System.Windows.Forms.Button _btnAddItem;
 		private System.Windows.Forms.ListBox _lstPinkFloydAlbums;
 		private System.Windows.Forms.Button _btnRemoveItem;
-		private System.Windows.Forms.ComboBox _cboAlbums;
+		private System.Windows.Forms.ComboBox _cboColors;
 		private System.Windows.Forms.Button _btnShowItem;
 		private System.ComponentModel.IContainer components;
 
-		internal virtual System.Windows.Forms.ComboBox cboAlbums
+		internal virtual System.Windows.Forms.ComboBox cboColors
 		{
 			get
 			{
-				return _cboAlbums;
+				return _cboColors;
 			}
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				if (_cboAlbums != null)
+				if (_cboColors != null)
 				{
 				}
-				_cboAlbums = value;
-				if (_cboAlbums != null)
+				_cboColors = value;
+				if (_cboColors != null)
 				{
 				}
 			}
@@ -183,7 +183,7 @@ namespace Lists
 			this.btnRemoveItem = new System.Windows.Forms.Button();
 			this.btnClearList = new System.Windows.Forms.Button();
 			this.btnShowItem = new System.Windows.Forms.Button();
-			this.cboAlbums = new System.Windows.Forms.ComboBox();
+			this.cboColors = new System.Windows.Forms.ComboBox();
 			this.SuspendLayout();
 			//
 			// lstPinkFloydAlbums
@@ -232,25 +232,25 @@ namespace Lists
 			this.btnShowItem.TabIndex = 4;
 			this.btnShowItem.Text = "Show Selected";
 			//
-			// cboAlbums
+			// cboColors
 			//
-			this.cboAlbums.Items.AddRange(new object[] {
+			this.cboColors.Items.AddRange(new object[] {
 															"Black",
 															"Blue",
 															"Gold",
 															"Green",
 															"Red",
 															"Yellow"});
-			this.cboAlbums.Location = new System.Drawing.Point(72, 8);
-			this.cboAlbums.Name = "cboAlbums";
-			this.cboAlbums.Size = new System.Drawing.Size(160, 21);
-			this.cboAlbums.TabIndex = 5;
+			this.cboColors.Location = new System.Drawing.Point(72, 8);
+			this.cboColors.Name = "cboColors";
+			this.cboColors.Size = new System.Drawing.Size(160, 21);
+			this.cboColors.TabIndex = 5;
 			//
 			// fclsLists
 			//
 			this.AutoScaleBaseSize = new System.Drawing.Size(5, 13);
 			this.ClientSize = new System.Drawing.Size(292, 286);
-			this.Controls.Add(this.cboAlbums);
+			this.Controls.Add(this.cboColors);
 			this.Controls.Add(this.btnShowItem);
 			this.Controls.Add(this.btnClearList);
 			this.Controls.Add(this.btnRemoveItem);

@@ -17,7 +17,7 @@ namespace Lists
 			{
 				form.Show();
 				Assert.Equal(6, form.lstPinkFloydAlbums.Items.Count);
-				Assert.Equal(6, form.cboAlbums.Items.Count);
+				Assert.Equal(6, form.cboColors.Items.Count);
 				form.btnAddItem.PerformClick();
 				form.btnAddItem.PerformClick();
 				Assert.Equal(2, form.lstPinkFloydAlbums.Items.Cast<object>().Count(item => (string)item == "Dark Side of the Moon"));
