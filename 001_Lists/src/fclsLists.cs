@@ -25,13 +25,7 @@ namespace Lists
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				if (_cboColors != null)
-				{
-				}
 				_cboColors = value;
-				if (_cboColors != null)
-				{
-				}
 			}
 		}
 
@@ -95,13 +89,7 @@ namespace Lists
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				if (_lstPinkFloydAlbums != null)
-				{
-				}
 				_lstPinkFloydAlbums = value;
-				if (_lstPinkFloydAlbums != null)
-				{
-				}
 			}
 		}
 
